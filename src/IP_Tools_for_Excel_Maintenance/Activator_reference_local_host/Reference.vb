@@ -281,6 +281,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
         End Function
     End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub HelloCompletedEventHandler(ByVal sender As Object, ByVal e As HelloCompletedEventArgs)
+
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
@@ -308,6 +311,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
         End Property
     End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub VerifyLicenseRequestCompletedEventHandler(ByVal sender As Object, ByVal e As VerifyLicenseRequestCompletedEventArgs)
+
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Diagnostics.DebuggerStepThroughAttribute()>  _
@@ -330,6 +336,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
             End Get
         End Property
     End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GenerateAndReturnLicenseCompletedEventHandler(ByVal sender As Object, ByVal e As GenerateAndReturnLicenseCompletedEventArgs)
 
     <System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
@@ -354,6 +363,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
         End Property
     End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub VerifyLicenseActivationCompletedEventHandler(ByVal sender As Object, ByVal e As VerifyLicenseActivationCompletedEventArgs)
+
     <System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
      System.Diagnostics.DebuggerStepThroughAttribute()>  _
@@ -374,6 +386,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
             End Get
         End Property
     End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ServerOnlineCompletedEventHandler(ByVal sender As Object, ByVal e As ServerOnlineCompletedEventArgs)
 
     <System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
@@ -397,6 +412,9 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
             End Get
         End Property
     End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ReverseStringCompletedEventHandler(ByVal sender As Object, ByVal e As ReverseStringCompletedEventArgs)
 
     <System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
