@@ -63,7 +63,7 @@ Partial Friend Class ActivationLicenseProvider
         If IO.File.Exists(LicenseFilePath) Then
             Dim lines As String() = IO.File.ReadAllLines(LicenseFilePath)
             Try
-                Dim server As New IP_Tools_for_Excel_Maintenance.Activator_reference_local_host.Activator() With {.Url = My.Settings.ActivatorUrl}
+                Dim server As New IP_Tools_for_Excel_Maintenance.Activator_reference_local_host.Activator()
                 If lines.Length >= 3 AndAlso server.VerifyLicenseActivation(1, lines(0), lines(1)) <> 0 Then
                     license = New ActivationLicense(type, lines(2))
                 End If

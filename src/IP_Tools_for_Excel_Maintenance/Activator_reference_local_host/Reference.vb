@@ -35,6 +35,7 @@ Namespace IP_Tools_for_Excel_Maintenance.Activator_reference_local_host
 
         Public Sub New()
             MyBase.New
+            Me.Url = Global.My.MySettings.Default.ActivatorUrl
             ' Default credentials are sent only to a local address. The flag stays False so that a
             ' later change of Url to a remote address can withdraw them again.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
