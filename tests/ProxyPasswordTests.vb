@@ -21,7 +21,11 @@ Public Class ProxyPasswordTests
     <Fact>
     Public Sub EscapeClearsTheCredentials()
         Using dialog As frmProxyPassword = Typed()
-            GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog, New Object() {New KeyEventArgs(Keys.Escape)})
+            ' As Windows Forms delivers the key: the dialog keys first, then KeyUp.
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            GetType(Form).GetMethod("ProcessDialogKey", flags).Invoke(dialog, New Object() {Keys.Escape})
+            Assert.True(dialog.Visible, "Escape must not press OK")
+            GetType(Control).GetMethod("OnKeyUp", flags).Invoke(dialog, New Object() {New KeyEventArgs(Keys.Escape)})
             Assert.Equal("", dialog.a_UserName)
             Assert.Equal("", dialog.a_PassWord)
         End Using

@@ -183,6 +183,7 @@ Partial Class frmProxyPassword
         Me.btn_ok.Name = "btn_ok"
         Me.btn_ok.Size = New System.Drawing.Size(70, 26)
         Me.btn_ok.TabIndex = 4
+        Me.btn_ok.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btn_ok.Text = "OK"
         '
         'chk_RememberProxyCredentials
@@ -202,7 +203,6 @@ Partial Class frmProxyPassword
         Me.AcceptButton = Me.btn_ok
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.CancelButton = Me.btn_ok
         Me.ClientSize = New System.Drawing.Size(526, 250)
         Me.ControlBox = False
         Me.Controls.Add(Me.chk_RememberProxyCredentials)
