@@ -25,14 +25,4 @@ Namespace My
             End Set
         End Property
     End Class
-
-    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
-    Friend Module MySettingsProperty
-
-        Friend ReadOnly Property Settings() As Global.My.MySettings
-            Get
-                Return Global.My.MySettings.Default
-            End Get
-        End Property
-    End Module
 End Namespace
