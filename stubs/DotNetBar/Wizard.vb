@@ -11,7 +11,6 @@ Namespace DevComponents.DotNetBar
     Public Enum eWizardPageChangeSource
         BackButton
         NextButton
-        Code
     End Enum
 
     Public Class WizardCancelPageChangeEventArgs
