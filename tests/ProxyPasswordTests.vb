@@ -13,6 +13,8 @@ Public Class ProxyPasswordTests
     Public Sub OkKeepsTheTypedCredentials()
         Using dialog As frmProxyPassword = Typed()
             dialog.btn_ok.PerformClick()
+            ' As a modal dialog closes after OK: FormClosing comes after the click.
+            dialog.Close()
             Assert.Equal("proxyuser", dialog.a_UserName)
             Assert.Equal("secret", dialog.a_PassWord)
         End Using

@@ -29,10 +29,11 @@ Public Class frmProxyPassword
 
 #Region "User canceled"
     ''' <summary>
-    ''' Runs on every close, so any path that closes the form returns empty credentials.
+    ''' Runs on every close, so any path but OK that closes the form returns empty credentials.
     ''' </summary>
     Private Sub frmProxyPassword_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
+        If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then Return
         Me.a_updated = True
         Me.a_UserName = ""
         Me.a_PassWord = ""
@@ -61,7 +62,7 @@ Public Class frmProxyPassword
     ''' </summary>
     Private Sub Form_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyClass.KeyUp
         If e.KeyCode = Keys.Escape Then
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             ' Close raises FormClosing, which clears the user name and password, so Escape
             ' cancels.
             Me.Close()
@@ -84,8 +85,8 @@ Public Class frmProxyPassword
         Me.a_UserName = Me.txt_uname.Text
         Me.a_PassWord = Me.txt_password.Text
 
-        ' Hide, not Close, so FormClosing does not run and clear the values just read from the
-        ' text boxes.
+        ' A modal dialog raises FormClosing even on Hide; btn_ok's DialogResult OK keeps it from
+        ' clearing the values just read from the text boxes.
         Me.Hide()
 
     End Sub
