@@ -68,7 +68,7 @@ Partial Public NotInheritable Class frm_Main
         Me.lbl_wiz_EmailAddress = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_EmailAddress = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.lbl_wid_OrderID = New DevComponents.DotNetBar.LabelX()
+        Me.lbl_wiz_OrderID = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_orderID = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.lbl_wiz_PurchaseCode = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_ActivationCode = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class frm_Main
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.lbl_wiz_ComputerName = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_ComputerName = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.txt_wix_OS_id = New DevComponents.DotNetBar.LabelX()
+        Me.lbl_wiz_OS_id = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_OS_id = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.lbl_wiz_Domain = New DevComponents.DotNetBar.LabelX()
         Me.txt_wiz_DomainName = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -465,14 +465,14 @@ Partial Public NotInheritable Class frm_Main
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(600, 84)
         Me.GroupBox3.Text = "Your purchase"
-        Me.GroupBox3.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl_wid_OrderID, Me.txt_wiz_orderID, Me.lbl_wiz_PurchaseCode, Me.txt_wiz_ActivationCode})
+        Me.GroupBox3.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl_wiz_OrderID, Me.txt_wiz_orderID, Me.lbl_wiz_PurchaseCode, Me.txt_wiz_ActivationCode})
         '
-        'lbl_wid_OrderID
+        'lbl_wiz_OrderID
         '
-        Me.lbl_wid_OrderID.Location = New System.Drawing.Point(10, 22)
-        Me.lbl_wid_OrderID.Name = "lbl_wid_OrderID"
-        Me.lbl_wid_OrderID.Size = New System.Drawing.Size(140, 20)
-        Me.lbl_wid_OrderID.Text = "Order ID:"
+        Me.lbl_wiz_OrderID.Location = New System.Drawing.Point(10, 22)
+        Me.lbl_wiz_OrderID.Name = "lbl_wiz_OrderID"
+        Me.lbl_wiz_OrderID.Size = New System.Drawing.Size(140, 20)
+        Me.lbl_wiz_OrderID.Text = "Order ID:"
         '
         'txt_wiz_orderID
         '
@@ -508,7 +508,7 @@ Partial Public NotInheritable Class frm_Main
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(600, 140)
         Me.GroupBox4.Text = "This computer"
-        Me.GroupBox4.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl_wiz_ComputerName, Me.txt_wiz_ComputerName, Me.txt_wix_OS_id, Me.txt_wiz_OS_id, Me.lbl_wiz_Domain, Me.txt_wiz_DomainName, Me.lbl_wiz_HardwareCode, Me.txt_wiz_HardwareCode})
+        Me.GroupBox4.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl_wiz_ComputerName, Me.txt_wiz_ComputerName, Me.lbl_wiz_OS_id, Me.txt_wiz_OS_id, Me.lbl_wiz_Domain, Me.txt_wiz_DomainName, Me.lbl_wiz_HardwareCode, Me.txt_wiz_HardwareCode})
         '
         'lbl_wiz_ComputerName
         '
@@ -524,12 +524,12 @@ Partial Public NotInheritable Class frm_Main
         Me.txt_wiz_ComputerName.Name = "txt_wiz_ComputerName"
         Me.txt_wiz_ComputerName.Size = New System.Drawing.Size(420, 22)
         '
-        'txt_wix_OS_id
+        'lbl_wiz_OS_id
         '
-        Me.txt_wix_OS_id.Location = New System.Drawing.Point(10, 50)
-        Me.txt_wix_OS_id.Name = "txt_wix_OS_id"
-        Me.txt_wix_OS_id.Size = New System.Drawing.Size(140, 20)
-        Me.txt_wix_OS_id.Text = "Operating system:"
+        Me.lbl_wiz_OS_id.Location = New System.Drawing.Point(10, 50)
+        Me.lbl_wiz_OS_id.Name = "lbl_wiz_OS_id"
+        Me.lbl_wiz_OS_id.Size = New System.Drawing.Size(140, 20)
+        Me.lbl_wiz_OS_id.Text = "Operating system:"
         '
         'txt_wiz_OS_id
         '
@@ -910,12 +910,12 @@ Partial Public NotInheritable Class frm_Main
     Friend WithEvents txt_wiz_orderID As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents txt_wiz_EmailAddress As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents lbl_wiz_EmailAddress As DevComponents.DotNetBar.LabelX
-    Friend WithEvents lbl_wid_OrderID As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lbl_wiz_OrderID As DevComponents.DotNetBar.LabelX
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl_wiz_ComputerName As DevComponents.DotNetBar.LabelX
-    Friend WithEvents txt_wix_OS_id As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lbl_wiz_OS_id As DevComponents.DotNetBar.LabelX
     Friend WithEvents lbl_wiz_Domain As DevComponents.DotNetBar.LabelX
     Friend WithEvents lbl_wiz_HardwareCode As DevComponents.DotNetBar.LabelX
     Friend WithEvents txt_wiz_HardwareCode As DevComponents.DotNetBar.Controls.TextBoxX
